@@ -50,11 +50,12 @@ Public Class Form1
 
             myAcceptSocket = mySocket.Accept()
             MsgBuf &= "远端: " & myAcceptSocket.RemoteEndPoint.ToString & ControlChars.CrLf
-            ' Only one client is accepted; this loop keeps receiving from it until a
-            ' SocketException ends it.
+            ' Only one client is accepted; this loop keeps receiving from it until it closes its
+            ' sending side (Receive returns 0) or a SocketException ends it.
             While True
                 MsgBuf &= "开始接受用户端连线，收受连线资料...." & ControlChars.CrLf
                 Dataread = myAcceptSocket.Receive(myByte)
+                If Dataread = 0 Then Exit While
                 MsgBuf &= "接收了 " & Dataread.ToString & " 个位组的资料 !!" & ControlChars.CrLf
                 StrBuf = Encoding.Unicode.GetString(myByte)
                 ' Receive returns a byte count and UTF-16 uses 2 bytes per character, so 10 bytes
