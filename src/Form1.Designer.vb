@@ -22,6 +22,7 @@ Partial Class Form1
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.btnListen = New System.Windows.Forms.Button()
+        Me.btnSend = New System.Windows.Forms.Button()
         Me.txtMessage = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
@@ -69,6 +70,17 @@ Partial Class Form1
         Me.btnListen.TabIndex = 0
         Me.btnListen.Text = "监听"
         Me.btnListen.UseVisualStyleBackColor = True
+        '
+        'btnSend
+        '
+        Me.btnSend.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSend.Location = New System.Drawing.Point(526, 106)
+        Me.btnSend.Margin = New System.Windows.Forms.Padding(4)
+        Me.btnSend.Name = "btnSend"
+        Me.btnSend.Size = New System.Drawing.Size(120, 40)
+        Me.btnSend.TabIndex = 13
+        Me.btnSend.Text = "发送"
+        Me.btnSend.UseVisualStyleBackColor = True
         '
         'txtMessage
         '
@@ -175,6 +187,7 @@ Partial Class Form1
         Me.pnlSignal.Controls.Add(Me.Label4)
         Me.pnlSignal.Controls.Add(Me.txtMessage)
         Me.pnlSignal.Controls.Add(Me.btnListen)
+        Me.pnlSignal.Controls.Add(Me.btnSend)
         Me.pnlSignal.Location = New System.Drawing.Point(178, 40)
         Me.pnlSignal.Name = "pnlSignal"
         Me.pnlSignal.Size = New System.Drawing.Size(699, 464)
@@ -394,6 +407,7 @@ Partial Class Form1
 
     End Sub
     Friend WithEvents btnListen As System.Windows.Forms.Button
+    Friend WithEvents btnSend As System.Windows.Forms.Button
     Friend WithEvents txtMessage As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label

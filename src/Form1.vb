@@ -141,6 +141,10 @@ Public Class Form1
         DataBuf = ""
     End Sub
 
+    Private Sub btnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSend.Click
+        SendData()
+    End Sub
+
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
         ' This appends, so each click adds the current content again.
         foodReceive.Text += txtContent.Text
