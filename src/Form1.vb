@@ -151,7 +151,7 @@ Public Class Form1
     End Sub
 
     Private Sub picClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuit.Click
-        Me.Close()
+        fEnd = True
     End Sub
 
     Private Sub maxmize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMaxmize.Click
