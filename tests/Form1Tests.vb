@@ -1,0 +1,155 @@
+Imports System.Drawing
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Text
+Imports System.Threading
+Imports Xunit
+
+'Drives Form1 as the program does: shown, typed into, clicked, with Timer1 ticking in the pumped
+'message loop, and a real ordering client on 127.0.0.1.
+Public Class Form1Tests
+
+    Private Shared Function Pump(ByVal done As Func(Of Boolean), Optional ByVal ms As Integer = 5000) As Boolean
+        Dim start As Integer = Environment.TickCount
+        While Not done() AndAlso Environment.TickCount - start < ms
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+        Return done()
+    End Function
+
+    'A shown Form1 listening on a free port of 127.0.0.1, and a client it has accepted.
+    Private Shared Function Connect(ByRef client As TcpClient) As Form1
+        Dim probe As New TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port As Integer = CType(probe.LocalEndpoint, IPEndPoint).Port
+        probe.Stop()
+        Dim form As New Form1()
+        form.Show()
+        form.txtPortNo.Text = port.ToString()
+        form.ipBox.Text = "127.0.0.1"
+        form.btnListen.PerformClick()
+        Assert.True(Pump(Function() form.txtMessage.Text.Contains("等待Socket用户端连线中")))
+        client = New TcpClient("127.0.0.1", port)
+        Assert.True(Pump(Function() form.txtMessage.Text.Contains("远端: 127.0.0.1")))
+        Return form
+    End Function
+
+    Private Shared Function Order(ByVal form As Form1, ByVal client As TcpClient, ByVal text As String) As Boolean
+        client.GetStream().Write(Encoding.Unicode.GetBytes(text), 0, text.Length * 2)
+        Return Pump(Function() form.txtContent.Text.Contains(text))
+    End Function
+
+    Private Shared Function Answer(ByVal client As TcpClient, ByVal length As Integer) As String
+        Dim buffer(length - 1) As Byte
+        Dim count As Integer = 0
+        client.ReceiveTimeout = 5000
+        While count < length
+            Dim read As Integer = client.GetStream().Read(buffer, count, length - count)
+            If read = 0 Then Exit While
+            count += read
+        End While
+        Return Encoding.Unicode.GetString(buffer, 0, count)
+    End Function
+
+    <Fact>
+    Public Sub LeftBarButtonsSwitchPanelsAndMoveTheMarker()
+        Using form As New Form1()
+            form.Show()
+            form.btnCart.PerformClick()
+            Assert.True(form.pnlFood.Visible)
+            Assert.False(form.pnlSignal.Visible)
+            Assert.Equal(form.btnCart.Top, form.pnlSelect.Top)
+            form.btnLink.PerformClick()
+            Assert.False(form.pnlFood.Visible)
+            Assert.True(form.pnlSignal.Visible)
+            Assert.Equal(form.btnLink.Top, form.pnlSelect.Top)
+        End Using
+    End Sub
+
+    'Raises a protected On... event method, as the mouse does on the top bar.
+    Private Shared Sub Raise(ByVal control As Control, ByVal name As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {e})
+    End Sub
+
+    <Fact>
+    Public Sub DraggingTheTopBarMovesTheWindow()
+        Using form As New Form1()
+            form.Show()
+            Dim grab As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+            Dim start As Point = form.Location
+            Cursor.Position = start + New Size(300, 10)
+            Raise(form.pnlTopside, "OnMouseDown", grab)
+            Cursor.Position = start + New Size(340, 30)
+            Raise(form.pnlTopside, "OnMouseMove", grab)
+            Raise(form.pnlTopside, "OnMouseUp", grab)
+            Assert.Equal(start + New Size(40, 20), form.Location)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ListenAcceptsOneClientAndShowsItsUtf16Order()
+        Dim client As TcpClient = Nothing
+        Using form As Form1 = Connect(client)
+            Using client
+                Assert.True(Order(form, client, "宫保鸡丁 x1"))
+                Assert.True(Pump(Function() form.txtMessage.Text.Contains("接收了 14 个位组的资料")))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RefreshAppendsTheReceivedOrderToTheOrderList()
+        Dim client As TcpClient = Nothing
+        Using form As Form1 = Connect(client)
+            Using client
+                Assert.True(Order(form, client, "鱼香肉丝 x2"))
+                form.btnNext.PerformClick()
+                Assert.Contains("鱼香肉丝 x2", form.foodReceive.Text)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConfirmAnswersTheClientAndEmptiesBothBoxes()
+        Dim client As TcpClient = Nothing
+        Using form As Form1 = Connect(client)
+            Using client
+                Assert.True(Order(form, client, "麻婆豆腐 x1"))
+                form.btnConfirm.PerformClick()
+                Assert.Equal("收到订单", Answer(client, 8))
+                Assert.True(Pump(Function() form.txtMessage.Text = "" AndAlso form.txtContent.Text = ""))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SendDeliversTheTypedTextToTheClient()
+        Dim client As TcpClient = Nothing
+        Using form As Form1 = Connect(client)
+            Using client
+                form.txtSend.Text = "请稍等"
+                form.btnSend.PerformClick()
+                Assert.Equal("请稍等", Answer(client, 6))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClientThatClosesItsSendingSideStillGetsTheConfirmation()
+        Dim client As TcpClient = Nothing
+        Using form As Form1 = Connect(client)
+            Using client
+                Assert.True(Order(form, client, "回锅肉 x1"))
+                client.Client.Shutdown(SocketShutdown.Send)
+                Pump(Function() False, 500)
+                Dim length As Integer = form.txtMessage.Text.Length
+                Pump(Function() False, 500)
+                Assert.Equal(length, form.txtMessage.Text.Length)
+                form.btnConfirm.PerformClick()
+                Assert.Equal("收到订单", Answer(client, 8))
+            End Using
+        End Using
+    End Sub
+End Class
