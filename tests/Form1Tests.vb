@@ -19,22 +19,25 @@ Public Class Form1Tests
         Return done()
     End Function
 
-    'A shown Form1 listening on a free port of 127.0.0.1, and a client it has accepted.
-    Private Shared Function Connect(ByRef client As TcpClient) As Form1
+    'Runs check on a shown Form1 listening on a free port of 127.0.0.1, with a client it has accepted;
+    'the client closes afterwards, which ends the receive loop.
+    Private Shared Sub WithClient(ByVal check As Action(Of Form1, TcpClient))
         Dim probe As New TcpListener(IPAddress.Loopback, 0)
         probe.Start()
         Dim port As Integer = CType(probe.LocalEndpoint, IPEndPoint).Port
         probe.Stop()
-        Dim form As New Form1()
-        form.Show()
-        form.txtPortNo.Text = port.ToString()
-        form.ipBox.Text = "127.0.0.1"
-        form.btnListen.PerformClick()
-        Assert.True(Pump(Function() form.txtMessage.Text.Contains("等待Socket用户端连线中")))
-        client = New TcpClient("127.0.0.1", port)
-        Assert.True(Pump(Function() form.txtMessage.Text.Contains("远端: 127.0.0.1")))
-        Return form
-    End Function
+        Using form As New Form1()
+            form.Show()
+            form.txtPortNo.Text = port.ToString()
+            form.ipBox.Text = "127.0.0.1"
+            form.btnListen.PerformClick()
+            Assert.True(Pump(Function() form.txtMessage.Text.Contains("等待Socket用户端连线中")))
+            Using client As New TcpClient("127.0.0.1", port)
+                Assert.True(Pump(Function() form.txtMessage.Text.Contains("远端: 127.0.0.1")))
+                check(form, client)
+            End Using
+        End Using
+    End Sub
 
     Private Shared Function Order(ByVal form As Form1, ByVal client As TcpClient, ByVal text As String) As Boolean
         client.GetStream().Write(Encoding.Unicode.GetBytes(text), 0, text.Length * 2)
@@ -90,66 +93,51 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ListenAcceptsOneClientAndShowsItsUtf16Order()
-        Dim client As TcpClient = Nothing
-        Using form As Form1 = Connect(client)
-            Using client
-                Assert.True(Order(form, client, "宫保鸡丁 x1"))
-                Assert.True(Pump(Function() form.txtMessage.Text.Contains("接收了 14 个位组的资料")))
-            End Using
-        End Using
+        WithClient(Sub(form, client)
+                       Assert.True(Order(form, client, "宫保鸡丁 x1"))
+                       Assert.True(Pump(Function() form.txtMessage.Text.Contains("接收了 14 个位组的资料")))
+                   End Sub)
     End Sub
 
     <Fact>
     Public Sub RefreshAppendsTheReceivedOrderToTheOrderList()
-        Dim client As TcpClient = Nothing
-        Using form As Form1 = Connect(client)
-            Using client
-                Assert.True(Order(form, client, "鱼香肉丝 x2"))
-                form.btnNext.PerformClick()
-                Assert.Contains("鱼香肉丝 x2", form.foodReceive.Text)
-            End Using
-        End Using
+        WithClient(Sub(form, client)
+                       Assert.True(Order(form, client, "鱼香肉丝 x2"))
+                       form.btnNext.PerformClick()
+                       Assert.Contains("鱼香肉丝 x2", form.foodReceive.Text)
+                   End Sub)
     End Sub
 
     <Fact>
     Public Sub ConfirmAnswersTheClientAndEmptiesBothBoxes()
-        Dim client As TcpClient = Nothing
-        Using form As Form1 = Connect(client)
-            Using client
-                Assert.True(Order(form, client, "麻婆豆腐 x1"))
-                form.btnConfirm.PerformClick()
-                Assert.Equal("收到订单", Answer(client, 8))
-                Assert.True(Pump(Function() form.txtMessage.Text = "" AndAlso form.txtContent.Text = ""))
-            End Using
-        End Using
+        WithClient(Sub(form, client)
+                       Assert.True(Order(form, client, "麻婆豆腐 x1"))
+                       form.btnConfirm.PerformClick()
+                       Assert.Equal("收到订单", Answer(client, 8))
+                       Assert.True(Pump(Function() form.txtMessage.Text = "" AndAlso form.txtContent.Text = ""))
+                   End Sub)
     End Sub
 
     <Fact>
     Public Sub SendDeliversTheTypedTextToTheClient()
-        Dim client As TcpClient = Nothing
-        Using form As Form1 = Connect(client)
-            Using client
-                form.txtSend.Text = "请稍等"
-                form.btnSend.PerformClick()
-                Assert.Equal("请稍等", Answer(client, 6))
-            End Using
-        End Using
+        WithClient(Sub(form, client)
+                       form.txtSend.Text = "请稍等"
+                       form.btnSend.PerformClick()
+                       Assert.Equal("请稍等", Answer(client, 6))
+                   End Sub)
     End Sub
 
     <Fact>
     Public Sub ClientThatClosesItsSendingSideStillGetsTheConfirmation()
-        Dim client As TcpClient = Nothing
-        Using form As Form1 = Connect(client)
-            Using client
-                Assert.True(Order(form, client, "回锅肉 x1"))
-                client.Client.Shutdown(SocketShutdown.Send)
-                Pump(Function() False, 500)
-                Dim length As Integer = form.txtMessage.Text.Length
-                Pump(Function() False, 500)
-                Assert.Equal(length, form.txtMessage.Text.Length)
-                form.btnConfirm.PerformClick()
-                Assert.Equal("收到订单", Answer(client, 8))
-            End Using
-        End Using
+        WithClient(Sub(form, client)
+                       Assert.True(Order(form, client, "回锅肉 x1"))
+                       client.Client.Shutdown(SocketShutdown.Send)
+                       Pump(Function() False, 500)
+                       Dim length As Integer = form.txtMessage.Text.Length
+                       Pump(Function() False, 500)
+                       Assert.Equal(length, form.txtMessage.Text.Length)
+                       form.btnConfirm.PerformClick()
+                       Assert.Equal("收到订单", Answer(client, 8))
+                   End Sub)
     End Sub
 End Class
