@@ -57,6 +57,19 @@ Public Class Form1Tests
     End Function
 
     <Fact>
+    Public Sub TheProgramStartsTheBorderlessWindowOnTheConnectionPanel()
+        Dim app As New My.MyApplication()
+        Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        GetType(My.MyApplication).GetMethod("OnCreateMainForm", flags).Invoke(app, Nothing)
+        Using form As Form1 = GetType(My.MyApplication).GetProperty("MainForm", flags).GetValue(app)
+            form.Show()
+            Assert.Equal("出餐端", form.Text)
+            Assert.Equal(FormBorderStyle.None, form.FormBorderStyle)
+            Assert.Same(form.pnlSignal, form.GetChildAtPoint(form.pnlSignal.Location + New Size(1, 1)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LeftBarButtonsSwitchPanelsAndMoveTheMarker()
         Using form As New Form1()
             form.Show()
