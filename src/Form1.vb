@@ -19,15 +19,18 @@ Public Class Form1
     End Sub
 
     Private Sub StartListen()
-        intPort = CInt(txtPortNo.Text)
         Try
+            intPort = CInt(txtPortNo.Text)
             mySocket = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
             ' ipBox must hold an IPv4 address of this machine, since the socket is InterNetwork.
             mySocket.Bind(New IPEndPoint(Net.IPAddress.Parse(ipBox.Text), intPort))
             mySocket.Listen(15)
             MsgBuf = "等待Socket用户端连线中....." & ControlChars.CrLf
             fListen = True
-        Catch ex As SocketException
+        Catch ex As Exception
+            ' A bad port or address, or a failed Bind: stop the waiting accept thread so that 监听
+            ' can be tried again.
+            AcceptThread.Abort()
             MessageBox.Show(ex.Message)
             Exit Sub
         End Try
@@ -72,10 +75,13 @@ Public Class Form1
     End Sub
 
     Private Sub btnListen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnListen.Click
+        ' Each Thread object can be started only once, so each click makes new ones. They run in
+        ' the background, so they end with the window however it is closed.
+        ListenThread = New Thread(AddressOf StartListen) With {.IsBackground = True}
+        AcceptThread = New Thread(AddressOf AcceptConnection) With {.IsBackground = True}
         ListenThread.Start()
         AcceptThread.Start()
-        ' Each Thread object can be started only once, so the button stays disabled after the
-        ' first click.
+        ' The button stays disabled while listening; Timer1 enables it again after a failed listen.
         btnListen.Enabled = False
     End Sub
 
@@ -91,6 +97,7 @@ Public Class Form1
         End If
         txtMessage.Text = MsgBuf
         txtContent.Text = DataBuf
+        If Not fListen AndAlso Not ListenThread.IsAlive Then btnListen.Enabled = True
     End Sub
     Private Sub SendData()
         Dim myByte(1024) As Byte

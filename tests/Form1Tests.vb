@@ -20,14 +20,15 @@ Public Class Form1Tests
     End Function
 
     'Runs check on a shown Form1 listening on a free port of 127.0.0.1, with a client it has accepted;
-    'the client closes afterwards, which ends the receive loop.
-    Private Shared Sub WithClient(ByVal check As Action(Of Form1, TcpClient))
+    'the client closes afterwards, which ends the receive loop. prepare, if given, runs before 监听.
+    Private Shared Sub WithClient(ByVal check As Action(Of Form1, TcpClient), Optional ByVal prepare As Action(Of Form1) = Nothing)
         Dim probe As New TcpListener(IPAddress.Loopback, 0)
         probe.Start()
         Dim port As Integer = CType(probe.LocalEndpoint, IPEndPoint).Port
         probe.Stop()
         Using form As New Form1()
             form.Show()
+            If prepare IsNot Nothing Then prepare(form)
             form.txtPortNo.Text = port.ToString()
             form.ipBox.Text = "127.0.0.1"
             form.btnListen.PerformClick()
@@ -109,6 +110,37 @@ Public Class Form1Tests
         WithClient(Sub(form, client)
                        Assert.True(Order(form, client, "宫保鸡丁 x1"))
                        Assert.True(Pump(Function() form.txtMessage.Text.Contains("接收了 14 个位组的资料")))
+                   End Sub)
+    End Sub
+
+    'Clicks button and closes the message box that the click brings up, on whichever thread shows it.
+    Private Shared Function ClickThroughMessage(ByVal button As Button) As Boolean
+        Dim shown As Boolean = False
+        Dim closer As New System.Windows.Forms.Timer() With {.Interval = 100}
+        AddHandler closer.Tick, Sub()
+                                    For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) Not TypeOf f Is Form1).ToList()
+                                        shown = True
+                                        box.BeginInvoke(New MethodInvoker(AddressOf box.Close))
+                                    Next
+                                End Sub
+        closer.Start()
+        button.PerformClick()
+        Pump(Function() shown)
+        closer.Dispose()
+        Return shown
+    End Function
+
+    <Fact>
+    Public Sub ABadPortOrAddressIsShownAndListenCanBeTriedAgain()
+        WithClient(Sub(form, client)
+                   End Sub,
+                   Sub(form)
+                       For Each entry As String() In {New String() {"", "127.0.0.1"}, New String() {"4000", "本机"}}
+                           form.txtPortNo.Text = entry(0)
+                           form.ipBox.Text = entry(1)
+                           Assert.True(ClickThroughMessage(form.btnListen))
+                           Assert.True(Pump(Function() form.btnListen.Enabled))
+                       Next
                    End Sub)
     End Sub
 
