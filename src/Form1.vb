@@ -107,7 +107,7 @@ Public Class Form1
             ' Sent as UTF-16 to match the decoding on receive; each character costs 2 bytes.
             DataWrite = myAcceptSocket.Send(Encoding.Unicode.GetBytes(txtSend.Text))
             MsgBuf &= "传送了 " & DataWrite.ToString & " 个位组的资料 !!" & ControlChars.CrLf
-        Catch ex As SocketException
+        Catch ex As Exception
             MessageBox.Show(ex.Message)
             Exit Sub
         End Try
@@ -121,7 +121,7 @@ Public Class Form1
             ' The 4-character receipt text goes out as 8 bytes.
             DataWrite = myAcceptSocket.Send(Encoding.Unicode.GetBytes(txtSend.Text))
             MsgBuf &= "传送了 " & DataWrite.ToString & " 个位组的资料 !!" & ControlChars.CrLf
-        Catch ex As SocketException
+        Catch ex As Exception
             MessageBox.Show(ex.Message)
             Exit Sub
         End Try

@@ -164,6 +164,15 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub ConfirmOrSendWithoutAClientShowsAMessage()
+        Using form As New Form1()
+            form.Show()
+            Assert.True(ClickThroughMessage(form.btnConfirm))
+            Assert.True(ClickThroughMessage(form.btnSend))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SendDeliversTheTypedTextToTheClient()
         WithClient(Sub(form, client)
                        form.txtSend.Text = "请稍等"
