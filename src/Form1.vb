@@ -36,11 +36,13 @@ Public Class Form1
         End Try
     End Sub
     Private Sub AcceptConnection()
-        ' A VB upper bound of 1024 gives 1025 bytes, so one Receive takes at most 512 whole UTF-16
-        ' characters.
+        ' A VB upper bound of 1024 gives 1025 bytes; with an odd byte kept from the last Receive
+        ' that makes at most 513 UTF-16 characters, which Chars(512) holds.
         Dim myByte(1024) As Byte
         Dim Dataread As Long
         Dim StrBuf As String
+        Dim Utf16 As Decoder = Encoding.Unicode.GetDecoder()
+        Dim Chars(512) As Char
 
         Try
 
@@ -60,10 +62,9 @@ Public Class Form1
                 Dataread = myAcceptSocket.Receive(myByte)
                 If Dataread = 0 Then Exit While
                 MsgBuf &= "接收了 " & Dataread.ToString & " 个位组的资料 !!" & ControlChars.CrLf
-                StrBuf = Encoding.Unicode.GetString(myByte)
-                ' Receive returns a byte count and UTF-16 uses 2 bytes per character, so 10 bytes
-                ' received keep the first 5 characters of the decoded buffer.
-                StrBuf = StrBuf.Substring(0, CInt(Dataread \ 2))
+                ' Only the Dataread bytes received are decoded; an odd last byte stays in the
+                ' decoder and joins the next Receive, so a character split across reads stays whole.
+                StrBuf = New String(Chars, 0, Utf16.GetChars(myByte, 0, CInt(Dataread), Chars, 0))
                 DataBuf &= StrBuf
                 Array.Clear(myByte, 0, myByte.Length)
             End While
