@@ -128,21 +128,21 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCart.Click
+    Private Sub btnCart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCart.Click
         pnlSelect.Height = btnCart.Height
         pnlSelect.Top = btnCart.Top
         pnlFood.Visible = True
         pnlSignal.Visible = False
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLink.Click
+    Private Sub btnLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLink.Click
         pnlSelect.Height = btnLink.Height
         pnlSelect.Top = btnLink.Top
         pnlFood.Visible = False
         pnlSignal.Visible = True
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConfirm.Click
+    Private Sub btnConfirm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConfirm.Click
         SendConfirm()
         ' Clearing both buffers empties the text boxes on the next tick.
         MsgBuf = ""
@@ -153,16 +153,16 @@ Public Class Form1
         SendData()
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
+    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
         ' This appends, so each click adds the current content again.
         foodReceive.Text += txtContent.Text
     End Sub
 
-    Private Sub picClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuit.Click
+    Private Sub btnQuit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuit.Click
         fEnd = True
     End Sub
 
-    Private Sub maxmize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMaxmize.Click
+    Private Sub btnMaxmize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMaxmize.Click
         If WindowState = FormWindowState.Normal Then
             WindowState = FormWindowState.Maximized
         ElseIf WindowState = FormWindowState.Maximized Then
@@ -170,7 +170,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub minimize_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMinimize.Click
+    Private Sub btnMinimize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMinimize.Click
         WindowState = FormWindowState.Minimized
     End Sub
 
