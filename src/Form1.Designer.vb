@@ -36,7 +36,7 @@ Partial Class Form1
         Me.Label5 = New System.Windows.Forms.Label()
         Me.ipBox = New System.Windows.Forms.TextBox()
         Me.pnlLeft = New System.Windows.Forms.Panel()
-        Me.btnMaxmize = New System.Windows.Forms.PictureBox()
+        Me.btnMaximize = New System.Windows.Forms.PictureBox()
         Me.btnCart = New System.Windows.Forms.Button()
         Me.btnMinimize = New System.Windows.Forms.PictureBox()
         Me.btnLink = New System.Windows.Forms.Button()
@@ -45,14 +45,14 @@ Partial Class Form1
         Me.pnlFood = New System.Windows.Forms.Panel()
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
-        Me.btnNext = New System.Windows.Forms.Button()
+        Me.btnRefresh = New System.Windows.Forms.Button()
         Me.btnConfirm = New System.Windows.Forms.Button()
         Me.foodReceive = New System.Windows.Forms.TextBox()
         Me.pnlRight = New System.Windows.Forms.Panel()
         Me.pnlSelect = New System.Windows.Forms.Panel()
         Me.pnlSignal.SuspendLayout()
         Me.pnlLeft.SuspendLayout()
-        CType(Me.btnMaxmize, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.btnMaximize, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.btnMinimize, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.btnQuit, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.pnlFood.SuspendLayout()
@@ -218,7 +218,7 @@ Partial Class Form1
         'pnlLeft
         '
         Me.pnlLeft.BackColor = System.Drawing.Color.FromArgb(CType(CType(175, Byte), Integer), CType(CType(17, Byte), Integer), CType(CType(23, Byte), Integer))
-        Me.pnlLeft.Controls.Add(Me.btnMaxmize)
+        Me.pnlLeft.Controls.Add(Me.btnMaximize)
         Me.pnlLeft.Controls.Add(Me.btnCart)
         Me.pnlLeft.Controls.Add(Me.btnMinimize)
         Me.pnlLeft.Controls.Add(Me.btnLink)
@@ -228,15 +228,15 @@ Partial Class Form1
         Me.pnlLeft.Size = New System.Drawing.Size(178, 504)
         Me.pnlLeft.TabIndex = 14
         '
-        'btnMaxmize
+        'btnMaximize
         '
-        Me.btnMaxmize.BackgroundImage = My.Resources.Resources.最大化
-        Me.btnMaxmize.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
-        Me.btnMaxmize.Location = New System.Drawing.Point(92, 0)
-        Me.btnMaxmize.Name = "btnMaxmize"
-        Me.btnMaxmize.Size = New System.Drawing.Size(40, 40)
-        Me.btnMaxmize.TabIndex = 2
-        Me.btnMaxmize.TabStop = False
+        Me.btnMaximize.BackgroundImage = My.Resources.Resources.最大化
+        Me.btnMaximize.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
+        Me.btnMaximize.Location = New System.Drawing.Point(92, 0)
+        Me.btnMaximize.Name = "btnMaximize"
+        Me.btnMaximize.Size = New System.Drawing.Size(40, 40)
+        Me.btnMaximize.TabIndex = 2
+        Me.btnMaximize.TabStop = False
         '
         'btnCart
         '
@@ -306,7 +306,7 @@ Partial Class Form1
         '
         Me.pnlFood.Controls.Add(Me.PictureBox2)
         Me.pnlFood.Controls.Add(Me.PictureBox1)
-        Me.pnlFood.Controls.Add(Me.btnNext)
+        Me.pnlFood.Controls.Add(Me.btnRefresh)
         Me.pnlFood.Controls.Add(Me.btnConfirm)
         Me.pnlFood.Controls.Add(Me.foodReceive)
         Me.pnlFood.Location = New System.Drawing.Point(178, 40)
@@ -334,14 +334,14 @@ Partial Class Form1
         Me.PictureBox1.TabIndex = 3
         Me.PictureBox1.TabStop = False
         '
-        'btnNext
+        'btnRefresh
         '
-        Me.btnNext.Location = New System.Drawing.Point(412, 382)
-        Me.btnNext.Name = "btnNext"
-        Me.btnNext.Size = New System.Drawing.Size(105, 45)
-        Me.btnNext.TabIndex = 2
-        Me.btnNext.Text = "刷新"
-        Me.btnNext.UseVisualStyleBackColor = True
+        Me.btnRefresh.Location = New System.Drawing.Point(412, 382)
+        Me.btnRefresh.Name = "btnRefresh"
+        Me.btnRefresh.Size = New System.Drawing.Size(105, 45)
+        Me.btnRefresh.TabIndex = 2
+        Me.btnRefresh.Text = "刷新"
+        Me.btnRefresh.UseVisualStyleBackColor = True
         '
         'btnConfirm
         '
@@ -396,7 +396,7 @@ Partial Class Form1
         Me.pnlSignal.ResumeLayout(False)
         Me.pnlSignal.PerformLayout()
         Me.pnlLeft.ResumeLayout(False)
-        CType(Me.btnMaxmize, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.btnMaximize, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.btnMinimize, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.btnQuit, System.ComponentModel.ISupportInitialize).EndInit()
         Me.pnlFood.ResumeLayout(False)
@@ -422,13 +422,13 @@ Partial Class Form1
     Friend WithEvents btnLink As System.Windows.Forms.Button
     Friend WithEvents pnlLeft As System.Windows.Forms.Panel
     Friend WithEvents pnlFood As System.Windows.Forms.Panel
-    Friend WithEvents btnNext As System.Windows.Forms.Button
+    Friend WithEvents btnRefresh As System.Windows.Forms.Button
     Friend WithEvents btnConfirm As System.Windows.Forms.Button
     Friend WithEvents foodReceive As System.Windows.Forms.TextBox
     Friend WithEvents pnlRight As System.Windows.Forms.Panel
     Friend WithEvents pnlSelect As System.Windows.Forms.Panel
     Friend WithEvents pnlTopside As System.Windows.Forms.Panel
-    Friend WithEvents btnMaxmize As System.Windows.Forms.PictureBox
+    Friend WithEvents btnMaximize As System.Windows.Forms.PictureBox
     Friend WithEvents btnMinimize As System.Windows.Forms.PictureBox
     Friend WithEvents btnQuit As System.Windows.Forms.PictureBox
     Friend WithEvents Label5 As System.Windows.Forms.Label

@@ -153,7 +153,7 @@ Public Class Form1
         SendData()
     End Sub
 
-    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
+    Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
         ' This appends, so each click adds the current content again.
         foodReceive.Text += txtContent.Text
     End Sub
@@ -162,7 +162,7 @@ Public Class Form1
         fEnd = True
     End Sub
 
-    Private Sub btnMaxmize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMaxmize.Click
+    Private Sub btnMaximize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMaximize.Click
         If WindowState = FormWindowState.Normal Then
             WindowState = FormWindowState.Maximized
         ElseIf WindowState = FormWindowState.Maximized Then

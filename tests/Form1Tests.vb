@@ -148,7 +148,7 @@ Public Class Form1Tests
     Public Sub RefreshAppendsTheReceivedOrderToTheOrderList()
         WithClient(Sub(form, client)
                        Assert.True(Order(form, client, "鱼香肉丝 x2"))
-                       form.btnNext.PerformClick()
+                       form.btnRefresh.PerformClick()
                        Assert.Contains("鱼香肉丝 x2", form.foodReceive.Text)
                    End Sub)
     End Sub
