@@ -39,8 +39,7 @@ Public Class Form1
         ' A VB upper bound of 1024 gives 1025 bytes; with an odd byte kept from the last Receive
         ' that makes at most 513 UTF-16 characters, which Chars(512) holds.
         Dim myByte(1024) As Byte
-        Dim Dataread As Long
-        Dim StrBuf As String
+        Dim Dataread As Integer
         Dim Utf16 As Decoder = Encoding.Unicode.GetDecoder()
         Dim Chars(512) As Char
 
@@ -64,8 +63,7 @@ Public Class Form1
                 MsgBuf &= "接收了 " & Dataread.ToString & " 个位组的资料 !!" & ControlChars.CrLf
                 ' Only the Dataread bytes received are decoded; an odd last byte stays in the
                 ' decoder and joins the next Receive, so a character split across reads stays whole.
-                StrBuf = New String(Chars, 0, Utf16.GetChars(myByte, 0, CInt(Dataread), Chars, 0))
-                DataBuf &= StrBuf
+                DataBuf &= New String(Chars, 0, Utf16.GetChars(myByte, 0, Dataread, Chars, 0))
                 Array.Clear(myByte, 0, myByte.Length)
             End While
         Catch ex As SocketException
@@ -101,7 +99,6 @@ Public Class Form1
         If Not fListen AndAlso Not ListenThread.IsAlive Then btnListen.Enabled = True
     End Sub
     Private Sub SendData()
-        Dim myByte(1024) As Byte
         Dim DataWrite As Long
 
         Try
@@ -114,7 +111,6 @@ Public Class Form1
         End Try
     End Sub
     Private Sub SendConfirm()
-        Dim myByte(1024) As Byte
         txtSend.Text = "收到订单"
         Dim DataWrite As Long
 
